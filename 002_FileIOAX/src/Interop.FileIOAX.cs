@@ -527,6 +527,30 @@ namespace FileIOAX
 	[ComImport, Guid("C14CEAF0-895B-437A-9E38-934EEBA0F61B"), TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FHidden)]
 	public interface _cFileIO
 	{
+		[DispId(1745027072)]
+		object FilesCounter
+		{
+			[DispId(1745027072), MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Struct)]
+			get;
+		}
+
+		[DispId(1745027073)]
+		int BufferSize
+		{
+			[DispId(1745027073), MethodImpl(MethodImplOptions.InternalCall)]
+			[param: In]
+			set;
+		}
+
+		[DispId(1745027074)]
+		string DestinationFile
+		{
+			[DispId(1745027074), MethodImpl(MethodImplOptions.InternalCall)]
+			[param: In][param: MarshalAs(UnmanagedType.BStr)]
+			set;
+		}
+
 		/// <summary>
 		/// DispIds are fixed by the component's type library. Changing one makes the call bind to a
 		/// different member or fail.
@@ -588,6 +612,32 @@ namespace FileIOAX
 	}
 
 	/// <summary>
+	/// The coclass interface: the members of _cFileIO and the events of __cFileIO_Event, created
+	/// as cFileIOClass.
+	/// </summary>
+	[ComImport, Guid("C14CEAF0-895B-437A-9E38-934EEBA0F61B"), CoClass(typeof(cFileIOClass))]
+	public interface cFileIO : _cFileIO, __cFileIO_Event
+	{
+	}
+
+	/// <summary>
+	/// The events of __cFileIO as .NET events, served by __cFileIO_EventProvider.
+	/// </summary>
+	[ComEventInterface(typeof(__cFileIO), typeof(__cFileIO_EventProvider)), ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+	public interface __cFileIO_Event
+	{
+		event __cFileIO_ProgressFileJoinEventHandler ProgressFileJoin;
+
+		event __cFileIO_DoneEventHandler Done;
+
+		event __cFileIO_AbortedEventHandler Aborted;
+
+		event __cFileIO_ErrorEventHandler Error;
+
+		event __cFileIO_ProgressFileCopyEventHandler ProgressFileCopy;
+	}
+
+	/// <summary>
 	/// ComSourceInterfaces names __cFileIO as the event interface. The runtime uses it to route the
 	/// events of __cFileIO_Event through __cFileIO_EventProvider.
 	/// </summary>
@@ -595,6 +645,40 @@ namespace FileIOAX
 	[ClassInterface(ClassInterfaceType.None)]
 	public class cFileIOClass : _cFileIO, cFileIO, __cFileIO_Event
 	{
+		[DispId(1745027072)]
+		public virtual extern object FilesCounter
+		{
+			[DispId(1745027072), MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Struct)]
+			get;
+		}
+
+		[DispId(1745027073)]
+		public virtual extern int BufferSize
+		{
+			[DispId(1745027073), MethodImpl(MethodImplOptions.InternalCall)]
+			[param: In]
+			set;
+		}
+
+		[DispId(1745027074)]
+		public virtual extern string DestinationFile
+		{
+			[DispId(1745027074), MethodImpl(MethodImplOptions.InternalCall)]
+			[param: In][param: MarshalAs(UnmanagedType.BStr)]
+			set;
+		}
+
+		public virtual extern event __cFileIO_ProgressFileJoinEventHandler ProgressFileJoin;
+
+		public virtual extern event __cFileIO_DoneEventHandler Done;
+
+		public virtual extern event __cFileIO_AbortedEventHandler Aborted;
+
+		public virtual extern event __cFileIO_ErrorEventHandler Error;
+
+		public virtual extern event __cFileIO_ProgressFileCopyEventHandler ProgressFileCopy;
+
 		/// <summary>
 		/// These extern members are bound by the runtime to the COM object. Their DispIds and
 		/// signatures must stay the same as those in _cFileIO.
