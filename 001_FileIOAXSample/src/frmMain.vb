@@ -41,6 +41,22 @@ Friend Class frmMain
 	End Sub
 	
 	Private Sub cmdJoinFiles_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdJoinFiles.Click
+		' Queues the Source File, then the text file of Add Text to File, and joins them into the
+		' Destination File, overwriting it as for Copy.
+		Dim overWrite As Boolean
+		
+		If chkOverWrite.CheckState = System.Windows.Forms.CheckState.Checked Then
+			overWrite = True
+		End If
+		
+		cFileIO1.FilesAdd(txtSource.Text)
+		cFileIO1.FilesAdd("C:\textfile.txt")
+		cFileIO1.DestinationFile = txtDest.Text
+		cFileIO1.JoinFiles(overWrite)
+	End Sub
+	
+	Private Sub cmdCanel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCanel.Click
+		cFileIO1.Abort()
 	End Sub
 	
 	Private Sub cmdReadFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReadFile.Click

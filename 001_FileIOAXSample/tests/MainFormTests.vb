@@ -89,4 +89,28 @@ Public Class MainFormTests
 			Assert.False(File.Exists("source.txt"))
 		End Using
 	End Sub
+
+	<Fact>
+	Public Sub JoinSourceAndTextFile()
+		Using driver As New FormDriver
+			File.WriteAllText("source.txt", "first ")
+			File.WriteAllText("C:\textfile.txt", "second")
+			driver.Form.txtSource.Text = "source.txt"
+			driver.Form.txtDest.Text = "joined.txt"
+			Assert.Equal({"Done."}, driver.Click(driver.Form.cmdJoinFiles))
+			Assert.Equal("first second", File.ReadAllText("joined.txt"))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub CancelStopsCopy()
+		Using driver As New FormDriver
+			File.WriteAllBytes("large.bin", New Byte(99999) {})
+			driver.Form.cFileIO1.BufferSize = 1000
+			driver.Form.txtSource.Text = "large.bin"
+			driver.Form.txtDest.Text = "copy.bin"
+			Assert.Equal({"Aborted."}, driver.Click(driver.Form.cmdCopy, Sub() driver.Form.cmdCanel.PerformClick()))
+			Assert.InRange(New FileInfo("copy.bin").Length, 0, 99999)
+		End Using
+	End Sub
 End Class
