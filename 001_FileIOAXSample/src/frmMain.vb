@@ -15,9 +15,18 @@ Friend Class frmMain
 			overWrite = True
 		End If
 		
-		' CInt throws on empty or non-numeric text and rounds fractions, so 2.5 becomes 2.
-		' Both boxes start at "-1".
-		cFileIO1.CopyFile(txtSource.Text, txtDest.Text, CInt(txtFrom.Text), CInt(txtLength.Text), overWrite)
+		' CInt rounds fractions, so 2.5 becomes 2. Both boxes start at "-1". Empty, non-numeric
+		' or out-of-range text, on which CInt throws, is shown as an error and copies nothing.
+		Dim copyFrom, copyLength As Integer
+		Try
+			copyFrom = CInt(txtFrom.Text)
+			copyLength = CInt(txtLength.Text)
+		Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+			MsgBox("Error - From and Length must be numbers from -2147483648 to 2147483647.")
+			Exit Sub
+		End Try
+		
+		cFileIO1.CopyFile(txtSource.Text, txtDest.Text, copyFrom, copyLength, overWrite)
 	End Sub
 	
 	Private Sub cmdDeleteFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDeleteFile.Click

@@ -40,8 +40,11 @@ Friend Class FormDriver
 				End If
 			End Sub
 		timer.Start()
-		button.PerformClick()
-		timer.Dispose()
+		Try
+			button.PerformClick()
+		Finally
+			timer.Dispose()
+		End Try
 		Return shown
 	End Function
 

@@ -35,6 +35,23 @@ Public Class MainFormTests
 	End Sub
 
 	<Fact>
+	Public Sub CopyRefusesFromOrLengthThatIsNoInteger()
+		Using driver As New FormDriver
+			File.WriteAllText("source.txt", "text")
+			driver.Form.txtSource.Text = "source.txt"
+			driver.Form.txtDest.Text = "copy.txt"
+			For Each box As TextBox In {driver.Form.txtFrom, driver.Form.txtLength}
+				For Each text As String In {"", "abc", "3000000000"}
+					box.Text = text
+					Assert.StartsWith("Error - From and Length", Assert.Single(driver.Click(driver.Form.cmdCopy)))
+					Assert.False(File.Exists("copy.txt"))
+				Next
+				box.Text = "-1"
+			Next
+		End Using
+	End Sub
+
+	<Fact>
 	Public Sub CopyOntoExistingFileFollowsOverwrite()
 		Using driver As New FormDriver
 			File.WriteAllText("source.txt", "new")
