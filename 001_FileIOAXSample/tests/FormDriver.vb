@@ -20,8 +20,8 @@ Friend Class FormDriver
 	End Sub
 
 	' Clicks button and returns the texts of the message boxes shown meanwhile, each closed as it
-	' comes; duringClick runs from a timer while the click is still going on.
-	Public Function Click(button As Button, Optional duringClick As Action = Nothing) As List(Of String)
+	' comes.
+	Public Function Click(button As Button) As List(Of String)
 		Dim shown As New List(Of String)
 		Dim timer As New Timer With {.Interval = 20}
 		AddHandler timer.Tick,
@@ -34,10 +34,6 @@ Friend Class FormDriver
 						Return
 					End If
 				Next
-				If duringClick IsNot Nothing Then
-					duringClick()
-					duringClick = Nothing
-				End If
 			End Sub
 		timer.Start()
 		Try

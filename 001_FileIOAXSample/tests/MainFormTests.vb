@@ -126,7 +126,9 @@ Public Class MainFormTests
 			driver.Form.cFileIO1.BufferSize = 1000
 			driver.Form.txtSource.Text = "large.bin"
 			driver.Form.txtDest.Text = "copy.bin"
-			Assert.Equal({"Aborted."}, driver.Click(driver.Form.cmdCopy, Sub() driver.Form.cmdCanel.PerformClick()))
+			' The first chunk's progress queues a Cancel click, which the copy's message loop then runs.
+			AddHandler driver.Form.cFileIO1.ProgressFileCopy, Sub() driver.Form.BeginInvoke(New Action(AddressOf driver.Form.cmdCanel.PerformClick))
+			Assert.Equal({"Aborted."}, driver.Click(driver.Form.cmdCopy))
 			Assert.InRange(New FileInfo("copy.bin").Length, 0, 99999)
 		End Using
 	End Sub
