@@ -136,33 +136,13 @@ namespace FileIOAX
 
 		private void Init()
 		{
-			IConnectionPoint connectionPoint = null;
 			// Each call to Init makes a fresh helper list, so any helpers held before are dropped.
 			// It is reached only when no connection point is held: on first subscription, or after
 			// the last handler was removed.
-			Guid iidSink = new Guid(new byte[16]
-			{
-				29,
-				40,
-				21,
-				46,
-				80,
-				246,
-				251,
-				70,
-				180,
-				178,
-				225,
-				210,
-				25,
-				224,
-				35,
-				131
-			});
+			Guid iidSink = typeof(__cFileIO).GUID;
 			// FindConnectionPoint fills the out value. The provider keeps that result as the only
 			// connection point that every sink helper advises on and unadvises from.
-			m_ConnectionPointContainer.FindConnectionPoint(ref iidSink, out connectionPoint);
-			m_ConnectionPoint = connectionPoint;
+			m_ConnectionPointContainer.FindConnectionPoint(ref iidSink, out m_ConnectionPoint);
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -182,11 +162,9 @@ namespace FileIOAX
 				// several handlers are for the same event. Adding the same delegate twice
 				// therefore advises twice, and each copy needs its own remove call.
 				__cFileIO_SinkHelper sinkHelper = new __cFileIO_SinkHelper();
-				int cookie = 0;
 				// Advise runs before the helper is stored. If Advise throws, nothing is added to
 				// the list, and the lock is still released by the finally block.
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_ProgressFileJoinDelegate = value;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -262,9 +240,7 @@ namespace FileIOAX
 					Init();
 				}
 				__cFileIO_SinkHelper sinkHelper = new __cFileIO_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_DoneDelegate = value;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -326,9 +302,7 @@ namespace FileIOAX
 					Init();
 				}
 				__cFileIO_SinkHelper sinkHelper = new __cFileIO_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_AbortedDelegate = value;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -390,9 +364,7 @@ namespace FileIOAX
 					Init();
 				}
 				__cFileIO_SinkHelper sinkHelper = new __cFileIO_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_ErrorDelegate = value;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -454,9 +426,7 @@ namespace FileIOAX
 					Init();
 				}
 				__cFileIO_SinkHelper sinkHelper = new __cFileIO_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_ProgressFileCopyDelegate = value;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
