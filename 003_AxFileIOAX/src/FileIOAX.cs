@@ -141,40 +141,35 @@ namespace AxFileIOAX {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FileSize(sFile);
-            return returnValue;
+            return this.ocx.FileSize(sFile);
         }
 
         public virtual int FileDelete(string sFile) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileDelete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FileDelete(sFile);
-            return returnValue;
+            return this.ocx.FileDelete(sFile);
         }
 
         public virtual int FileTextAdd(string sText, string sFile) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileTextAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FileTextAdd(sText, sFile);
-            return returnValue;
+            return this.ocx.FileTextAdd(sText, sFile);
         }
 
         public virtual string FileTextRead(string sFile) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileTextRead", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.FileTextRead(sFile);
-            return returnValue;
+            return this.ocx.FileTextRead(sFile);
         }
 
         public virtual string FileNameGetPath(string sFileName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileNameGetPath", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.FileNameGetPath(sFileName);
-            return returnValue;
+            return this.ocx.FileNameGetPath(sFileName);
         }
 
         /// <summary>
@@ -185,16 +180,14 @@ namespace AxFileIOAX {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileNameGetName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object returnValue = this.ocx.FileNameGetName(sPath);
-            return returnValue;
+            return this.ocx.FileNameGetName(sPath);
         }
 
         public virtual string FileNameGetExtention(string sFileName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileNameGetExtention", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.FileNameGetExtention(sFileName);
-            return returnValue;
+            return this.ocx.FileNameGetExtention(sFileName);
         }
 
         public virtual int Init() {
@@ -205,40 +198,34 @@ namespace AxFileIOAX {
             // calling it has the same effect as calling Init("") below.
             object[] paramsArray = new object[1];
             paramsArray[0] = "";
-            object[] temp_parameters = paramsArray;
-            System.Type type_ocx = typeof(FileIOAX._cFileIO);
             // GetMethod throws AmbiguousMatchException if _cFileIO ever declares more than one
             // Init overload, and returns null if it declares none, so this lookup depends on a
             // single Init on that interface.
-            System.Reflection.MethodInfo methodInfo = type_ocx.GetMethod("Init");
+            System.Reflection.MethodInfo methodInfo = typeof(FileIOAX._cFileIO).GetMethod("Init");
             // The cast to int fails at runtime if the control's Init ever returns another type,
             // because Invoke hands back a boxed object.
-            int returnValue = ((int)(methodInfo.Invoke(this.ocx, temp_parameters)));
-            return returnValue;
+            return ((int)(methodInfo.Invoke(this.ocx, paramsArray)));
         }
 
         public virtual int Init(string sKey) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Init", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Init(sKey);
-            return returnValue;
+            return this.ocx.Init(sKey);
         }
 
         public virtual int FilesAdd(string sFileName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FilesAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FilesAdd(sFileName);
-            return returnValue;
+            return this.ocx.FilesAdd(sFileName);
         }
 
         public virtual int JoinFiles(bool bOverWrite) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("JoinFiles", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.JoinFiles(bOverWrite);
-            return returnValue;
+            return this.ocx.JoinFiles(bOverWrite);
         }
 
         /// <summary>
@@ -249,8 +236,7 @@ namespace AxFileIOAX {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CopyFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CopyFile(sSource, sDestination, lFrom, lLength, bOverWrite);
-            return returnValue;
+            return this.ocx.CopyFile(sSource, sDestination, lFrom, lLength, bOverWrite);
         }
 
         /// <summary>
@@ -422,23 +408,19 @@ namespace AxFileIOAX {
         }
 
         public virtual void Done() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnDone(this.parent, e);
+            this.parent.RaiseOnDone(this.parent, new System.EventArgs());
         }
 
         public virtual void Aborted() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnAborted(this.parent, e);
+            this.parent.RaiseOnAborted(this.parent, new System.EventArgs());
         }
 
         public virtual void Error(int lErrNum, string sErrDescription) {
-            __cFileIO_ErrorEvent e = new __cFileIO_ErrorEvent(lErrNum, sErrDescription);
-            this.parent.RaiseOnError(this.parent, e);
+            this.parent.RaiseOnError(this.parent, new __cFileIO_ErrorEvent(lErrNum, sErrDescription));
         }
 
         public virtual void ProgressFileCopy(string sFile, int lPercent, int lPosition) {
-            __cFileIO_ProgressFileCopyEvent e = new __cFileIO_ProgressFileCopyEvent(sFile, lPercent, lPosition);
-            this.parent.RaiseOnProgressFileCopy(this.parent, e);
+            this.parent.RaiseOnProgressFileCopy(this.parent, new __cFileIO_ProgressFileCopyEvent(sFile, lPercent, lPosition));
         }
     }
 }
